@@ -3,7 +3,7 @@ Imports System.IO.Ports
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub frmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         'Descargar la comunicación USB si existe
         If ComActivo.IsOpen = True Then
 
@@ -15,7 +15,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub frmMain_Load(sender As Object, e As EventArgs)
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         For Each comm As String In My.Computer.Ports.SerialPortNames
             JCBoxComs.Items.Add(comm)
