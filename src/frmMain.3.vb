@@ -114,7 +114,7 @@ Partial Public Class frmMain
 
     End Sub
     '********************************************************************************************************
-    Private Sub WinSockCliente_DatosRecibidos(ByVal datos As String)
+    Private Sub WinSockCliente_DatosRecibidos(ByVal datos As String) Handles Me.DatosRecibidos
         ' Frames arrive on the socket thread, so processing is marshalled to the form's thread
         ' before it touches controls.
         If Me.InvokeRequired Then

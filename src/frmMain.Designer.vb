@@ -147,7 +147,7 @@ Partial Class frmMain
         Me.Label68 = New System.Windows.Forms.Label()
         Me.TextBox46 = New System.Windows.Forms.TextBox()
         Me.Label69 = New System.Windows.Forms.Label()
-        Me.ComActivo = New System.IO.Ports.SerialPort(Me.components)
+        Me.ComActivo = New PuertoSerieMono(Me.components)
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.Label127 = New System.Windows.Forms.Label()

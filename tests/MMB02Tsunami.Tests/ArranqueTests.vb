@@ -1,3 +1,4 @@
+<Collection("Programa")>
 Public Class ArranqueTests
     <Fact>
     Public Sub AlArrancarMuestraLaVersionYLosPuertosSerie()

@@ -1,7 +1,18 @@
 Imports System.Reflection
 Imports System.Threading
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+''' <summary>
+''' Every test class shares the one running program and the ports behind it, and runs in this
+''' collection; at its end the ports' processes are stopped.
+''' </summary>
+<CollectionDefinition("Programa")>
+Public Class Programa
+    Implements ICollectionFixture(Of Programa), IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Parar()
+    End Sub
+End Class
 
 ''' <summary>
 ''' Runs the program as its Main does, on a thread of its own, and lets a test act on its main
@@ -19,6 +30,9 @@ Module Ui
     ''' <summary>Starts the program unless its main window is already open.</summary>
     Sub Arrancar()
         If Hilo IsNot Nothing AndAlso Hilo.IsAlive Then Return
+        ' The ports come first, so that the program lists them.
+        Lanzar("bash", """" & Raiz() & "/stubs/iniciar-unidad.sh""", PuertoUnidad)
+        Lanzar("socat", "PTY,link=" & PuertoMudo & ",raw,echo=0 SYSTEM:""cat >/dev/null""", PuertoMudo)
         Hilo = New Thread(Sub() Call New MMB02Tsunami.My.MyApplication().Run(New String() {})) With {.IsBackground = True}
         Hilo.SetApartmentState(ApartmentState.STA)
         Hilo.Start()
@@ -29,6 +43,71 @@ Module Ui
         Principal = Application.OpenForms.OfType(Of frmMain).First()
         EnUi(Sub() Return)
     End Sub
+
+    ''' <summary>The unit's stand-in answers on this port; nothing answers on PuertoMudo.</summary>
+    Public Const PuertoUnidad As String = "/dev/ttyUSB90"
+    Public Const PuertoMudo As String = "/dev/ttyUSB91"
+    Private ReadOnly Procesos As New List(Of Process)
+
+    Private Sub Lanzar(ByVal programa As String, ByVal argumentos As String, ByVal puerto As String)
+        If IO.File.Exists(puerto) Then Return
+        Procesos.Add(Process.Start(New ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False}))
+        Dim limite = Now.AddSeconds(60)
+        Do Until IO.File.Exists(puerto) OrElse Now > limite
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ''' <summary>Stops the processes behind the ports with SIGTERM, so socat removes its links.</summary>
+    Sub Parar()
+        If Procesos.Count > 0 Then Process.Start("kill", String.Join(" ", Procesos.Select(Function(p) p.Id))).WaitForExit()
+        Procesos.Clear()
+    End Sub
+
+    Function Raiz() As String
+        Dim carpeta = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.Directory.Exists(IO.Path.Combine(carpeta, "stubs"))
+            carpeta = IO.Path.GetDirectoryName(carpeta.TrimEnd("/"c))
+        Loop
+        Return carpeta
+    End Function
+
+    ''' <summary>Picks puerto in COM and clicks Conectar, after Desconectar if a port is open.</summary>
+    Sub Conectar(Optional ByVal puerto As String = PuertoUnidad)
+        EnUi(Sub()
+                 If Principal.ComActivo.IsOpen Then Principal.btnConectar.PerformClick()
+                 Principal.JCBoxComs.SelectedItem = puerto
+                 Principal.btnConectar.PerformClick()
+             End Sub)
+    End Sub
+
+    Sub Desconectar()
+        EnUi(Sub() If Principal.ComActivo.IsOpen Then Principal.btnConectar.PerformClick())
+    End Sub
+
+    ''' <summary>The fields of General and Iridium, in the order of the unit's memory.</summary>
+    Public ReadOnly Parametros() As String = {"nudActualizacionHoraria", "txtAlarmaBateriaBaja", "txtAlarmaSobrecorriente", "txtResetIridium1", "txtResetIridium2", "txtResetMF12", "txtResetAIS", "txtResetHIPAP", "nudResetModulosIridium", "nudTimeoutIridium", "nudTMaxSinIridium", "nudMaxmensajesDia", "nudFiltroDeteccionDia", "nudDireccionCnode", "nudTMaxSinrecibirCnode", "nudHoraEnvioD0", "nudMinutoEnvioD0", "cboxCantidadTramasD1", "nudMinutosTimeoutTelemando", "nudGradosLatitudOrigen", "nudGradosLongitudOrigen", "nudMetrosBorneo", "nudFrecPrimeraHoraAlarma", "nudFrecEnvioAlarma", "nudRadioBorneoMaximo"}
+    Public ReadOnly Informacion() As String = {"txtVersionHardware", "txtVersionFirmware", "txtNumSerie", "txtmmbFechaFabricacion"}
+
+    ''' <summary>Types a value of its own into every field of General and Iridium.</summary>
+    Sub RellenarFormulario()
+        EnUi(Sub()
+                 With Principal
+                     .nudActualizacionHoraria.Value = 12 : .txtAlarmaBateriaBaja.Text = "11,25" : .txtAlarmaSobrecorriente.Text = "02,75"
+                     .txtResetIridium1.Text = "10,5" : .txtResetIridium2.Text = "20,5" : .txtResetMF12.Text = "30,5" : .txtResetAIS.Text = "40,5" : .txtResetHIPAP.Text = "50,5"
+                     .nudResetModulosIridium.Value = 120 : .nudTimeoutIridium.Value = 20 : .nudTMaxSinIridium.Value = 60 : .nudMaxmensajesDia.Value = 8
+                     .nudFiltroDeteccionDia.Value = 3 : .nudDireccionCnode.Value = 5000 : .nudTMaxSinrecibirCnode.Value = 70 : .nudHoraEnvioD0.Value = 7
+                     .nudMinutoEnvioD0.Value = 30 : .cboxCantidadTramasD1.SelectedItem = "6" : .nudMinutosTimeoutTelemando.Value = 25
+                     .nudGradosLatitudOrigen.Value = 40.25D : .nudGradosLongitudOrigen.Value = -3.5D : .nudMetrosBorneo.Value = 250
+                     .nudFrecPrimeraHoraAlarma.Value = 12 : .nudFrecEnvioAlarma.Value = 600 : .nudRadioBorneoMaximo.Value = 2000
+                 End With
+             End Sub)
+    End Sub
+
+    ''' <summary>The texts of the main window's controls of these names, wherever they stand.</summary>
+    Function Textos(ByVal ParamArray nombres() As String) As String()
+        Return EnUi(Function() nombres.Select(Function(n) Principal.Controls.Find(n, True).Single().Text).ToArray())
+    End Function
 
     Sub EnUi(ByVal accion As Action)
         Arrancar()
