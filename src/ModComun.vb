@@ -502,7 +502,7 @@ Module ModComun
                 'Minuto Envío Datos D27
                 If ParametersVector(24) < 60 Then .nudMinutoEnvioD0.Value = ParametersVector(24) Else .nudMinutoEnvioD0.Value = 0
                 'Cantidad de Tramas que se recuperan mediante el Telemando D28
-                If ParametersVector(25) <= 1 Then .cboxCantidadTramasD1.SelectedIndex = ParametersVector(25) Else .cboxCantidadTramasD1.SelectedIndex = 0
+                If ParametersVector(25) <= 1 Then .cboxCantidadTramasD1.SelectedIndex = ParametersVector(25) Else .cboxCantidadTramasD1.SelectedIndex = If(ParametersVector(25) = 3, 0, 1)
                 'Minutos de Timeout de un Telemando D29
                 .nudMinutosTimeoutTelemando.Value = ParametersVector(26)
                 'Latitud de Origen Grados Sexagesimales D30

@@ -72,4 +72,11 @@ Partial Class frmMain
     Friend WithEvents RadioButton14 As System.Windows.Forms.RadioButton
     Friend WithEvents txtResetIridium1 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents Label307 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ArchivoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNuevo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbrir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGuardar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AcercadeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -212,11 +212,11 @@ Partial Public Class frmMain
         Call MostrarBarraProgreso(False)
     End Sub
 
-    Private Sub mnuSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalir.Click
         Me.Close()
     End Sub
 
-    Private Sub mnuNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNuevo.Click
         Try
             If MsgBox("¿Esta seguro de que desea borrar la información de todas las pestañas?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
@@ -227,13 +227,13 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub mnuAbrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAbrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbrir.Click
         Call MostrarBarraProgreso(True)
         Call LeerParametrosDeArchivo(True)
         Call MostrarBarraProgreso(False)
     End Sub
 
-    Private Sub mnuGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGuardar.Click
         If MMB02_ComprobarFormulario() = False Then
             If MsgBox("¿Desea continuar almacenando el fichero?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
@@ -245,7 +245,7 @@ Partial Public Class frmMain
         Call MostrarBarraProgreso(False)
     End Sub
 
-    Private Sub AcercadeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AcercadeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AcercadeToolStripMenuItem.Click
         AcercaDe.ShowDialog()
     End Sub
 

@@ -8,6 +8,13 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.ArchivoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNuevo = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuAbrir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuGuardar = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AcercadeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.nudMinutoEnvioD0 = New System.Windows.Forms.NumericUpDown()
         Me.nudHoraEnvioD0 = New System.Windows.Forms.NumericUpDown()
         Me.cboxCantidadTramasD1 = New System.Windows.Forms.ComboBox()
@@ -330,6 +337,7 @@ Partial Class frmMain
         CType(Me.nudMinutosTimeoutTelemando, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox3.SuspendLayout()
         CType(Me.nudFiltroDeteccionDia, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'nudMinutoEnvioD0
@@ -642,7 +650,7 @@ Partial Class frmMain
         Me.gboxTipoConexion.Controls.Add(Me.JCBoxComs)
         Me.gboxTipoConexion.Controls.Add(Me.Label6)
         Me.gboxTipoConexion.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gboxTipoConexion.Location = New System.Drawing.Point(374, 283)
+        Me.gboxTipoConexion.Location = New System.Drawing.Point(374, 307)
         Me.gboxTipoConexion.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.gboxTipoConexion.Name = "gboxTipoConexion"
         Me.gboxTipoConexion.Padding = New System.Windows.Forms.Padding(3, 4, 3, 4)
@@ -817,7 +825,7 @@ Partial Class frmMain
         Me.gboxInformacion.Controls.Add(Me.txtVersionFirmware)
         Me.gboxInformacion.Controls.Add(Me.Label173)
         Me.gboxInformacion.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gboxInformacion.Location = New System.Drawing.Point(374, 117)
+        Me.gboxInformacion.Location = New System.Drawing.Point(374, 141)
         Me.gboxInformacion.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.gboxInformacion.Name = "gboxInformacion"
         Me.gboxInformacion.Padding = New System.Windows.Forms.Padding(3, 4, 3, 4)
@@ -909,7 +917,7 @@ Partial Class frmMain
         Me.pnlBarraProgreso.Controls.Add(Me.lblTextoProgreso)
         Me.pnlBarraProgreso.Controls.Add(Me.Label9)
         Me.pnlBarraProgreso.Controls.Add(Me.PictureBox1)
-        Me.pnlBarraProgreso.Location = New System.Drawing.Point(259, 11)
+        Me.pnlBarraProgreso.Location = New System.Drawing.Point(259, 35)
         Me.pnlBarraProgreso.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.pnlBarraProgreso.Name = "pnlBarraProgreso"
         Me.pnlBarraProgreso.Size = New System.Drawing.Size(292, 135)
@@ -2699,7 +2707,7 @@ Partial Class frmMain
         Me.GroupBox1.Controls.Add(Me.Label102)
         Me.GroupBox1.Controls.Add(Me.Label100)
         Me.GroupBox1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GroupBox1.Location = New System.Drawing.Point(374, 15)
+        Me.GroupBox1.Location = New System.Drawing.Point(374, 39)
         Me.GroupBox1.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Padding = New System.Windows.Forms.Padding(3, 4, 3, 4)
@@ -2745,7 +2753,7 @@ Partial Class frmMain
         Me.GroupBox2.Controls.Add(Me.txtResetIridium1)
         Me.GroupBox2.Controls.Add(Me.Label8)
         Me.GroupBox2.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GroupBox2.Location = New System.Drawing.Point(14, 283)
+        Me.GroupBox2.Location = New System.Drawing.Point(14, 307)
         Me.GroupBox2.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Padding = New System.Windows.Forms.Padding(3, 4, 3, 4)
@@ -2940,7 +2948,7 @@ Partial Class frmMain
         Me.GroupBox3.Controls.Add(Me.Label52)
         Me.GroupBox3.Controls.Add(Me.Label11)
         Me.GroupBox3.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GroupBox3.Location = New System.Drawing.Point(14, 15)
+        Me.GroupBox3.Location = New System.Drawing.Point(14, 39)
         Me.GroupBox3.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Padding = New System.Windows.Forms.Padding(3, 4, 3, 4)
@@ -2976,22 +2984,70 @@ Partial Class frmMain
         Me.Label1.TabIndex = 4
         Me.Label1.Text = "horas"
         '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ArchivoToolStripMenuItem, Me.AcercadeToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(710, 24)
+        Me.MenuStrip1.TabIndex = 6
+        Me.MenuStrip1.Text = "MenuStrip1"
+        '
+        'ArchivoToolStripMenuItem
+        '
+        Me.ArchivoToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNuevo, Me.mnuAbrir, Me.mnuGuardar, Me.mnuSalir})
+        Me.ArchivoToolStripMenuItem.Name = "ArchivoToolStripMenuItem"
+        Me.ArchivoToolStripMenuItem.Size = New System.Drawing.Size(60, 20)
+        Me.ArchivoToolStripMenuItem.Text = "Archivo"
+        '
+        'mnuNuevo
+        '
+        Me.mnuNuevo.Name = "mnuNuevo"
+        Me.mnuNuevo.Size = New System.Drawing.Size(152, 22)
+        Me.mnuNuevo.Text = "Nuevo"
+        '
+        'mnuAbrir
+        '
+        Me.mnuAbrir.Name = "mnuAbrir"
+        Me.mnuAbrir.Size = New System.Drawing.Size(152, 22)
+        Me.mnuAbrir.Text = "Abrir"
+        '
+        'mnuGuardar
+        '
+        Me.mnuGuardar.Name = "mnuGuardar"
+        Me.mnuGuardar.Size = New System.Drawing.Size(152, 22)
+        Me.mnuGuardar.Text = "Guardar"
+        '
+        'mnuSalir
+        '
+        Me.mnuSalir.Name = "mnuSalir"
+        Me.mnuSalir.Size = New System.Drawing.Size(152, 22)
+        Me.mnuSalir.Text = "Salir"
+        '
+        'AcercadeToolStripMenuItem
+        '
+        Me.AcercadeToolStripMenuItem.Name = "AcercadeToolStripMenuItem"
+        Me.AcercadeToolStripMenuItem.Size = New System.Drawing.Size(71, 20)
+        Me.AcercadeToolStripMenuItem.Text = "Acerca de"
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(710, 669)
+        Me.ClientSize = New System.Drawing.Size(710, 693)
         Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.gboxTipoConexion)
         Me.Controls.Add(Me.gboxInformacion)
         Me.Controls.Add(Me.pnlBarraProgreso)
+        Me.Controls.Add(Me.MenuStrip1)
         Me.DoubleBuffered = True
         Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.MaximizeBox = False
         Me.Name = "frmMain"
@@ -3056,7 +3112,10 @@ Partial Class frmMain
         Me.GroupBox3.ResumeLayout(False)
         Me.GroupBox3.PerformLayout()
         CType(Me.nudFiltroDeteccionDia, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
 End Class

@@ -29,19 +29,20 @@ Module Ui
 
     ''' <summary>Starts the program unless its main window is already open.</summary>
     Sub Arrancar()
-        If Hilo IsNot Nothing AndAlso Hilo.IsAlive Then Return
+        If Hilo IsNot Nothing AndAlso Hilo.IsAlive AndAlso Not Principal.IsDisposed Then Return
         ' The ports come first, so that the program lists them.
         Lanzar("bash", """" & Raiz() & "/stubs/iniciar-unidad.sh""", PuertoUnidad)
         Lanzar("socat", "PTY,link=" & PuertoMudo & ",raw,echo=0 SYSTEM:""cat >/dev/null""", PuertoMudo)
-        Hilo = New Thread(Sub() Call New MMB02Tsunami.My.MyApplication().Run(New String() {})) With {.IsBackground = True}
+        ' The first idle of its message loop comes once the main window is shown, after its Load.
+        Dim listo As New ManualResetEvent(False)
+        Hilo = New Thread(Sub()
+                              AddHandler Application.Idle, Sub() listo.Set()
+                              Call New MMB02Tsunami.My.MyApplication().Run(New String() {})
+                          End Sub) With {.IsBackground = True}
         Hilo.SetApartmentState(ApartmentState.STA)
         Hilo.Start()
-        Dim limite = Now.AddSeconds(30)
-        Do Until Application.OpenForms.OfType(Of frmMain).Any(Function(f) f.IsHandleCreated) OrElse Now > limite
-            Thread.Sleep(50)
-        Loop
-        Principal = Application.OpenForms.OfType(Of frmMain).First()
-        EnUi(Sub() Return)
+        listo.WaitOne(30000)
+        Principal = Application.OpenForms.OfType(Of frmMain).First(Function(f) Not f.IsDisposed)
     End Sub
 
     ''' <summary>The unit's stand-in answers on this port; nothing answers on PuertoMudo.</summary>
@@ -89,19 +90,28 @@ Module Ui
     Public ReadOnly Parametros() As String = {"nudActualizacionHoraria", "txtAlarmaBateriaBaja", "txtAlarmaSobrecorriente", "txtResetIridium1", "txtResetIridium2", "txtResetMF12", "txtResetAIS", "txtResetHIPAP", "nudResetModulosIridium", "nudTimeoutIridium", "nudTMaxSinIridium", "nudMaxmensajesDia", "nudFiltroDeteccionDia", "nudDireccionCnode", "nudTMaxSinrecibirCnode", "nudHoraEnvioD0", "nudMinutoEnvioD0", "cboxCantidadTramasD1", "nudMinutosTimeoutTelemando", "nudGradosLatitudOrigen", "nudGradosLongitudOrigen", "nudMetrosBorneo", "nudFrecPrimeraHoraAlarma", "nudFrecEnvioAlarma", "nudRadioBorneoMaximo"}
     Public ReadOnly Informacion() As String = {"txtVersionHardware", "txtVersionFirmware", "txtNumSerie", "txtmmbFechaFabricacion"}
 
-    ''' <summary>Types a value of its own into every field of General and Iridium.</summary>
+    ''' <summary>Gives every field of General and Iridium a value of its own.</summary>
     Sub RellenarFormulario()
         EnUi(Sub()
                  With Principal
-                     .nudActualizacionHoraria.Value = 12 : .txtAlarmaBateriaBaja.Text = "11,25" : .txtAlarmaSobrecorriente.Text = "02,75"
+                     Poner(.nudActualizacionHoraria, 12D) : .txtAlarmaBateriaBaja.Text = "11,25" : .txtAlarmaSobrecorriente.Text = "02,75"
                      .txtResetIridium1.Text = "10,5" : .txtResetIridium2.Text = "20,5" : .txtResetMF12.Text = "30,5" : .txtResetAIS.Text = "40,5" : .txtResetHIPAP.Text = "50,5"
-                     .nudResetModulosIridium.Value = 120 : .nudTimeoutIridium.Value = 20 : .nudTMaxSinIridium.Value = 60 : .nudMaxmensajesDia.Value = 8
-                     .nudFiltroDeteccionDia.Value = 3 : .nudDireccionCnode.Value = 5000 : .nudTMaxSinrecibirCnode.Value = 70 : .nudHoraEnvioD0.Value = 7
-                     .nudMinutoEnvioD0.Value = 30 : .cboxCantidadTramasD1.SelectedItem = "6" : .nudMinutosTimeoutTelemando.Value = 25
-                     .nudGradosLatitudOrigen.Value = 40.25D : .nudGradosLongitudOrigen.Value = -3.5D : .nudMetrosBorneo.Value = 250
-                     .nudFrecPrimeraHoraAlarma.Value = 12 : .nudFrecEnvioAlarma.Value = 600 : .nudRadioBorneoMaximo.Value = 2000
+                     Poner(.nudResetModulosIridium, 120D) : Poner(.nudTimeoutIridium, 20D) : Poner(.nudTMaxSinIridium, 60D) : Poner(.nudMaxmensajesDia, 8D)
+                     Poner(.nudFiltroDeteccionDia, 3D) : Poner(.nudDireccionCnode, 5000D) : Poner(.nudTMaxSinrecibirCnode, 70D) : Poner(.nudHoraEnvioD0, 7D)
+                     Poner(.nudMinutoEnvioD0, 30D) : .cboxCantidadTramasD1.SelectedItem = "6" : Poner(.nudMinutosTimeoutTelemando, 25D)
+                     Poner(.nudGradosLatitudOrigen, 40.25D) : Poner(.nudGradosLongitudOrigen, -3.5D) : Poner(.nudMetrosBorneo, 250D)
+                     Poner(.nudFrecPrimeraHoraAlarma, 12D) : Poner(.nudFrecEnvioAlarma, 600D) : Poner(.nudRadioBorneoMaximo, 2000D)
                  End With
              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Sets a NumericUpDown by way of its minimum, so that its text follows the value even where
+    ''' Borrar_Formulario left the text apart from it.
+    ''' </summary>
+    Private Sub Poner(ByVal campo As NumericUpDown, ByVal valor As Decimal)
+        campo.Value = campo.Minimum
+        campo.Value = valor
     End Sub
 
     ''' <summary>The texts of the main window's controls of these names, wherever they stand.</summary>
@@ -122,7 +132,8 @@ Module Ui
     ''' <summary>
     ''' Runs accion on the program's thread and answers each dialog it opens with the next of
     ''' respuestas: a button's text, or a path that a file dialog then saves or opens. Dialogs past
-    ''' the last answer are cancelled. Returns the texts of the message boxes shown, in order.
+    ''' the last answer are cancelled. Returns, in order, the text of each message box shown and the
+    ''' title of each other dialog.
     ''' </summary>
     Function Responder(ByVal accion As Action, ByVal ParamArray respuestas() As String) As List(Of String)
         Dim mensajes As New List(Of String)
@@ -136,7 +147,7 @@ Module Ui
                          If dialogo Is Nothing Then Return
                          vistos.Add(dialogo)
                          Dim texto = dialogo.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                         If texto IsNot Nothing Then mensajes.Add(CStr(texto.GetValue(dialogo)))
+                         mensajes.Add(If(texto Is Nothing, dialogo.Text, CStr(texto.GetValue(dialogo))))
                          Dim respuesta = If(pendientes.Count > 0, pendientes.Dequeue(), "")
                          Dim botones = Controles(dialogo).OfType(Of Button)()
                          If respuesta.Contains("/") Then
