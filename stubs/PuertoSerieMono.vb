@@ -4,23 +4,27 @@ Imports System.Reflection
 
 ' Stand-in for one member of Mono's SerialPort: Mono 6.8 never raises DataReceived. Under Mono alone,
 ' this port watches for waiting bytes and raises the event through Mono's own OnDataReceived; under
-' .NET it is the plain SerialPort.
+' .NET it is the plain SerialPort. It watches with a timer of the thread that creates it, the form's:
+' from a thread of its own, some of the replies that the handler posts to the form were seen lost.
 Public Class PuertoSerieMono
     Inherits SerialPort
 
-    Private ReadOnly Vigilante As Threading.Timer
-    Private Avisando As Integer
+    Private ReadOnly Vigilante As Timer
+    Private Avisando As Boolean
 
     Public Sub New(ByVal container As IContainer)
         MyBase.New(container)
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
-            Vigilante = New Threading.Timer(AddressOf Vigilar, Nothing, 50, 50)
+            Vigilante = New Timer With {.Interval = 50}
+            AddHandler Vigilante.Tick, AddressOf Vigilar
+            Vigilante.Start()
         End If
     End Sub
 
-    Private Sub Vigilar(ByVal estado As Object)
+    Private Sub Vigilar(ByVal sender As Object, ByVal e As EventArgs)
         ' One event at a time, as the handler reads what it was raised for.
-        If Threading.Interlocked.Exchange(Avisando, 1) = 1 Then Return
+        If Avisando Then Return
+        Avisando = True
         Try
             If IsOpen AndAlso BytesToRead > 0 Then
                 Dim tipo As Type = GetType(SerialDataReceivedEventArgs)
@@ -30,7 +34,7 @@ Public Class PuertoSerieMono
         Catch ex As Exception
             ' A port closed between the check and the read, or a reply cut short.
         Finally
-            Avisando = 0
+            Avisando = False
         End Try
     End Sub
 End Class
