@@ -121,6 +121,25 @@ Public Class FicherosTests
     End Sub
 
     <Fact>
+    Public Sub TrasAbrirFicheroYNuevoAbrirFicheroSbdMuestraCadaValorDelFichero()
+        Dim antes = Rellenar()
+        Dim formulario = Ruta(".mmbtsk"), exportado = Ruta(".sbd")
+        Responder(Sub() Principal.btnGuardarFicheroMMB02.PerformClick(), formulario)
+        Responder(Sub() Principal.btnEscribirFicheroIridium.PerformClick(), exportado)
+        ' Each box shows another value before the form is opened.
+        EnUi(Sub()
+                 For Each campo In Parametros.Select(Function(n) Principal.Controls.Find(n, True).Single()).OfType(Of NumericUpDown)()
+                     campo.Value = campo.Minimum
+                 Next
+             End Sub)
+        Responder(Sub() Principal.btnAbrirFicheroMMB02.PerformClick(), formulario)
+        Responder(Sub() Principal.mnuNuevo.PerformClick(), "Yes")
+
+        Responder(Sub() Principal.btnLeerFicheroIridium.PerformClick(), exportado)
+        Assert.Equal(antes, Textos(Todos))
+    End Sub
+
+    <Fact>
     Public Sub UnFicheroSbdConOtraCabeceraOCambiadoNoSeImporta()
         Rellenar()
         Dim bueno = Ruta(".sbd"), cabecera = Ruta(".sbd"), cambiado = Ruta(".sbd")

@@ -94,24 +94,15 @@ Module Ui
     Sub RellenarFormulario()
         EnUi(Sub()
                  With Principal
-                     Poner(.nudActualizacionHoraria, 12D) : .txtAlarmaBateriaBaja.Text = "11,25" : .txtAlarmaSobrecorriente.Text = "02,75"
+                     .nudActualizacionHoraria.Value = 12D : .txtAlarmaBateriaBaja.Text = "11,25" : .txtAlarmaSobrecorriente.Text = "02,75"
                      .txtResetIridium1.Text = "10,5" : .txtResetIridium2.Text = "20,5" : .txtResetMF12.Text = "30,5" : .txtResetAIS.Text = "40,5" : .txtResetHIPAP.Text = "50,5"
-                     Poner(.nudResetModulosIridium, 120D) : Poner(.nudTimeoutIridium, 20D) : Poner(.nudTMaxSinIridium, 60D) : Poner(.nudMaxmensajesDia, 8D)
-                     Poner(.nudFiltroDeteccionDia, 3D) : Poner(.nudDireccionCnode, 5000D) : Poner(.nudTMaxSinrecibirCnode, 70D) : Poner(.nudHoraEnvioD0, 7D)
-                     Poner(.nudMinutoEnvioD0, 30D) : .cboxCantidadTramasD1.SelectedItem = "6" : Poner(.nudMinutosTimeoutTelemando, 25D)
-                     Poner(.nudGradosLatitudOrigen, 40.25D) : Poner(.nudGradosLongitudOrigen, -3.5D) : Poner(.nudMetrosBorneo, 250D)
-                     Poner(.nudFrecPrimeraHoraAlarma, 12D) : Poner(.nudFrecEnvioAlarma, 600D) : Poner(.nudRadioBorneoMaximo, 2000D)
+                     .nudResetModulosIridium.Value = 120D : .nudTimeoutIridium.Value = 20D : .nudTMaxSinIridium.Value = 60D : .nudMaxmensajesDia.Value = 8D
+                     .nudFiltroDeteccionDia.Value = 3D : .nudDireccionCnode.Value = 5000D : .nudTMaxSinrecibirCnode.Value = 70D : .nudHoraEnvioD0.Value = 7D
+                     .nudMinutoEnvioD0.Value = 30D : .cboxCantidadTramasD1.SelectedItem = "6" : .nudMinutosTimeoutTelemando.Value = 25D
+                     .nudGradosLatitudOrigen.Value = 40.25D : .nudGradosLongitudOrigen.Value = -3.5D : .nudMetrosBorneo.Value = 250D
+                     .nudFrecPrimeraHoraAlarma.Value = 12D : .nudFrecEnvioAlarma.Value = 600D : .nudRadioBorneoMaximo.Value = 2000D
                  End With
              End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Sets a NumericUpDown by way of its minimum, so that its text follows the value even where
-    ''' Borrar_Formulario left the text apart from it.
-    ''' </summary>
-    Private Sub Poner(ByVal campo As NumericUpDown, ByVal valor As Decimal)
-        campo.Value = campo.Minimum
-        campo.Value = valor
     End Sub
 
     ''' <summary>The texts of the main window's controls of these names, wherever they stand.</summary>
