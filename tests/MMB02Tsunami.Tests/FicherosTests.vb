@@ -112,21 +112,10 @@ Public Class FicherosTests
     <Fact>
     Public Sub AbrirFicheroSbdDevuelveLosValoresExportados()
         Dim antes = Rellenar()
-        Dim fichero = Ruta(".sbd")
-        Responder(Sub() Principal.btnEscribirFicheroIridium.PerformClick(), fichero)
-        Vaciar()
-
-        Assert.Equal({"Open"}, Responder(Sub() Principal.btnLeerFicheroIridium.PerformClick(), fichero))
-        Assert.Equal(antes, Textos(Todos))
-    End Sub
-
-    <Fact>
-    Public Sub TrasAbrirFicheroYNuevoAbrirFicheroSbdMuestraCadaValorDelFichero()
-        Dim antes = Rellenar()
-        Dim formulario = Ruta(".mmbtsk"), exportado = Ruta(".sbd")
+        Dim formulario = Ruta(".mmbtsk"), fichero = Ruta(".sbd")
         Responder(Sub() Principal.btnGuardarFicheroMMB02.PerformClick(), formulario)
-        Responder(Sub() Principal.btnEscribirFicheroIridium.PerformClick(), exportado)
-        ' Each box shows another value before the form is opened.
+        Responder(Sub() Principal.btnEscribirFicheroIridium.PerformClick(), fichero)
+        ' Each box shows another value before the form is opened, and Nuevo then clears it.
         EnUi(Sub()
                  For Each campo In Parametros.Select(Function(n) Principal.Controls.Find(n, True).Single()).OfType(Of NumericUpDown)()
                      campo.Value = campo.Minimum
@@ -135,7 +124,7 @@ Public Class FicherosTests
         Responder(Sub() Principal.btnAbrirFicheroMMB02.PerformClick(), formulario)
         Responder(Sub() Principal.mnuNuevo.PerformClick(), "Yes")
 
-        Responder(Sub() Principal.btnLeerFicheroIridium.PerformClick(), exportado)
+        Assert.Equal({"Open"}, Responder(Sub() Principal.btnLeerFicheroIridium.PerformClick(), fichero))
         Assert.Equal(antes, Textos(Todos))
     End Sub
 
