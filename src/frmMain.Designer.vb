@@ -521,7 +521,6 @@ Partial Class frmMain
         Me.nudActualizacionHoraria.Location = New System.Drawing.Point(196, 18)
         Me.nudActualizacionHoraria.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.nudActualizacionHoraria.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
-        Me.nudActualizacionHoraria.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudActualizacionHoraria.Name = "nudActualizacionHoraria"
         Me.nudActualizacionHoraria.Size = New System.Drawing.Size(71, 21)
         Me.nudActualizacionHoraria.TabIndex = 0

@@ -89,13 +89,17 @@ Public Class UnidadTests
 
     <Fact>
     Public Sub LosValoresFueraDeRangoSeMuestranComoLosFijaElCodigo()
-        ' Reset modems 250, Iridium timeout 120, day filter 11, Cnode 0*256+200, D$1 count 3.
+        ' Clock update 150, reset modems 250, Iridium timeout 120, day filter 11, Cnode 0*256+200, D$1 count 3.
         Dim fuera = Bloque0.Split(","c)
-        fuera(15) = "250" : fuera(16) = "120" : fuera(19) = "11" : fuera(20) = "0" : fuera(21) = "200" : fuera(25) = "3"
+        fuera(0) = "150" : fuera(15) = "250" : fuera(16) = "120" : fuera(19) = "11" : fuera(20) = "0" : fuera(21) = "200" : fuera(25) = "3"
         Assert.Empty(Responder(Sub() MMB02_ProcesarConfirmacionLectura("$MMB02,02,,,0,42," & String.Join(",", fuera))))
 
-        Assert.Equal({"240", "99", "0", "1000", "3"}, Textos("nudResetModulosIridium", "nudTimeoutIridium", "nudFiltroDeteccionDia", "nudDireccionCnode", "cboxCantidadTramasD1"))
-        Assert.Equal({Color.Red, Color.Red}, EnUi(Function() {Principal.nudFiltroDeteccionDia.ForeColor, Principal.nudDireccionCnode.ForeColor}))
+        Assert.Equal({"0", "240", "99", "0", "1000", "3"}, Textos("nudActualizacionHoraria", "nudResetModulosIridium", "nudTimeoutIridium", "nudFiltroDeteccionDia", "nudDireccionCnode", "cboxCantidadTramasD1"))
+        Assert.Equal({Color.Red, Color.Red, Color.Red}, EnUi(Function() {Principal.nudActualizacionHoraria.ForeColor, Principal.nudFiltroDeteccionDia.ForeColor, Principal.nudDireccionCnode.ForeColor}))
+
+        ' A unit whose memory is all zero.
+        Assert.Empty(Responder(Sub() MMB02_ProcesarConfirmacionLectura("$MMB02,02,,,0,42," & String.Join(",", Enumerable.Repeat("0", 42)))))
+        Assert.Equal({"0"}, Textos("nudActualizacionHoraria"))
     End Sub
 
     ''' <summary>Runs accion with one try of half a second a frame, the least the form allows.</summary>
