@@ -36,8 +36,9 @@ Module Mod_ProcesarEntradas
         trama = trama.Replace(",,", ", ,")
         trama = trama.Replace(",,", ", ,")
 
-        ' InStr is 1-based, so this keeps the text before "*". A frame with no "*" makes the
-        ' length -1, and Substring throws.
+        ' InStr is 1-based, so this keeps the text before "*". A frame with no "*" has no
+        ' checksum and is dropped.
+        If InStr(trama, "*") = 0 Then Exit Sub
         trama = trama.Substring(0, InStr(trama, "*") - 1)
 
         'Ver el tipo de trama que ha entrado

@@ -164,18 +164,23 @@ Partial Public Class frmMain
         Dim PosicionCabecera As Integer = 0
 
         ' This handler runs on a serial worker thread, so DatosRecibidos subscribers are not on
-        ' the UI thread. ReadLine waits for NewLine, up to the 1000 ms ReadTimeout.
-        Mensaje = ComActivo.ReadLine
+        ' the UI thread. ReadLine waits for NewLine, up to the 1000 ms ReadTimeout. A line not
+        ' ended by then, or a port closed during the read, leaves nothing to forward.
+        Try
+            Mensaje = ComActivo.ReadLine
+        Catch ex As Exception
+            Exit Sub
+        End Try
 
         ' InStr is 1-based and returns 0 when absent, so lines without "$" are dropped.
         PosicionCabecera = InStr(Mensaje, "$")
 
         If PosicionCabecera > 0 Then
 
-            ' The length is counted from the start of the line, not from "$": with "$" at 1 and
-            ' "*" at 20 it keeps 21 characters, through the two checksum characters after "*".
-            ' Without "*" only two characters from "$" are kept.
-            Mensaje = Mid(Mensaje, PosicionCabecera, InStr(Mensaje, "*") + 2)
+            ' The frame runs from "$" through the two checksum characters after the first "*"
+            ' behind it. Without "*" only two characters from "$" are kept.
+            Mensaje = Mid(Mensaje, PosicionCabecera)
+            Mensaje = Mid(Mensaje, 1, InStr(Mensaje, "*") + 2)
             RaiseEvent DatosRecibidos(Mensaje)
         End If
 

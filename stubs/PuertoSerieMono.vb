@@ -31,8 +31,11 @@ Public Class PuertoSerieMono
                 Dim argumentos As Object = Activator.CreateInstance(tipo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
                 GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {tipo}, Nothing).Invoke(Me, New Object() {argumentos})
             End If
+        Catch ex As TargetInvocationException
+            ' The handler's own failure goes on, as it would leave .NET's serial thread.
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
         Catch ex As Exception
-            ' A port closed between the check and the read, or a reply cut short.
+            ' A port closed between the check and the count.
         Finally
             Avisando = False
         End Try

@@ -32,7 +32,7 @@ Module Ui
         If Hilo IsNot Nothing AndAlso Hilo.IsAlive AndAlso Not Principal.IsDisposed Then Return
         ' The ports come first, so that the program lists them.
         Lanzar("bash", """" & Raiz() & "/stubs/iniciar-unidad.sh""", PuertoUnidad)
-        Lanzar("socat", "PTY,link=" & PuertoMudo & ",raw,echo=0 SYSTEM:""cat >/dev/null""", PuertoMudo)
+        Lanzar("socat", "PTY,link=" & PuertoMudo & ",raw,echo=0 SYSTEM:""while read -r l; do printf %sMMB02 $; done""", PuertoMudo)
         ' The first idle of its message loop comes once the main window is shown, after its Load.
         Dim listo As New ManualResetEvent(False)
         Hilo = New Thread(Sub()
@@ -45,7 +45,10 @@ Module Ui
         Principal = Application.OpenForms.OfType(Of frmMain).First(Function(f) Not f.IsDisposed)
     End Sub
 
-    ''' <summary>The unit's stand-in answers on this port; nothing answers on PuertoMudo.</summary>
+    ''' <summary>
+    ''' The unit's stand-in answers on this port; on PuertoMudo each request gets only the start of
+    ''' a reply, a line never ended.
+    ''' </summary>
     Public Const PuertoUnidad As String = "/dev/ttyUSB90"
     Public Const PuertoMudo As String = "/dev/ttyUSB91"
     Private ReadOnly Procesos As New List(Of Process)

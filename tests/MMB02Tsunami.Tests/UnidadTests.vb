@@ -60,7 +60,8 @@ Public Class UnidadTests
     End Sub
 
     <Fact>
-    Public Sub UnaPeticionSinRespuestaSeCuentaComoPerdida()
+    Public Sub UnaPeticionSinRespuestaEnteraSeCuentaComoPerdida()
+        ' The line of each reply never ends, so each read waits out the port's timeout.
         Conectar(PuertoMudo)
         Dim mensajes = ConReintentoCorto(Sub() Principal.btnMMBLeerParametros.PerformClick())
         Desconectar()
@@ -69,15 +70,17 @@ Public Class UnidadTests
     End Sub
 
     <Fact>
-    Public Sub UnaTramaConChecksumErroneoSeDescarta()
+    Public Sub UnaTramaConChecksumErroneoOSinElSeDescarta()
         Dim cuerpo = "$MMB02,02,1,2,0,1,5"
-        Assert.Equal({"", cuerpo}, EnUi(Function()
-                                            TramaMMB02_RespuestaLecturaParametro = ""
-                                            ProcesarTrama_Entrada(cuerpo & "*00")
-                                            Dim descartada = TramaMMB02_RespuestaLecturaParametro
-                                            ProcesarTrama_Entrada(cuerpo & CheckSum(cuerpo))
-                                            Return {descartada, TramaMMB02_RespuestaLecturaParametro}
-                                        End Function))
+        Assert.Equal({"", "", cuerpo}, EnUi(Function()
+                                                TramaMMB02_RespuestaLecturaParametro = ""
+                                                ProcesarTrama_Entrada(cuerpo & "*00")
+                                                Dim descartada = TramaMMB02_RespuestaLecturaParametro
+                                                ProcesarTrama_Entrada(cuerpo)
+                                                Dim sinChecksum = TramaMMB02_RespuestaLecturaParametro
+                                                ProcesarTrama_Entrada(cuerpo & CheckSum(cuerpo))
+                                                Return {descartada, sinChecksum, TramaMMB02_RespuestaLecturaParametro}
+                                            End Function))
     End Sub
 
     <Fact>
