@@ -206,6 +206,7 @@ Module ModComun
             sw.WriteLine(cadena)
             sw.Close()
             MsgBox("Fichero almacenado correctamente", MsgBoxStyle.Information)
+            Return True
         Catch ex As Exception
             MsgBox(ex.Message, , "Error al guardar los datos en fichero.")
             Return False
@@ -351,6 +352,7 @@ Module ModComun
                         End If
                     End If
                 Next
+                Return True
             Else
                 'Si no es válida la versión no continuamos leyendo
             End If
@@ -361,10 +363,11 @@ Module ModComun
     Function VersionValidaDeFichero(ByVal File As String) As Boolean
         Try
             Dim sr As New IO.StreamReader(File)
+            Dim NumVersion As String = sr.ReadLine
+            sr.Close()
             ' An empty file makes ReadLine return Nothing. Replace then throws, and the Catch
             ' returns False.
-            Dim NumVersion As String = sr.ReadLine.Replace("Version: ", "")
-            sr.Close()
+            NumVersion = NumVersion.Replace("Version: ", "")
             If NumVersion <> Version Then
                 If MsgBox("El archivo que trata de importar no se corresponde con la versión actual del programa. Pueden producirse conflictos. ¿Desea continuar importando?", vbYesNo + vbInformation) = vbYes Then
                     ' The user can accept a version mismatch. The import then proceeds by position

@@ -282,9 +282,9 @@ Module Mod_Funciones
                 If Not RutaFicheroLog Is Nothing Then
                     ' The file is opened in append mode and closed on every call, so each line is
                     ' on disk before the next one is written.
-                    Dim sr As New StreamWriter(RutaFicheroLog, True)
-                    sr.WriteLine(Now & " " & DatosIn)
-                    sr.Close()
+                    Using sr As New StreamWriter(RutaFicheroLog, True)
+                        sr.WriteLine(Now & " " & DatosIn)
+                    End Using
                 End If
             End If
 
