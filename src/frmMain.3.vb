@@ -34,6 +34,7 @@ Partial Public Class frmMain
 
             Return True
         Catch ex As Exception
+            If (tcpClnt IsNot Nothing) Then tcpClnt.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error en Conectar")
             Mod_Funciones.Logear("No se ha podido establecer conexión con el puerto TCP/IP, causa: " & ex.Message & vbCrLf)
             Return False
@@ -153,12 +154,12 @@ Partial Public Class frmMain
                 j = InStrRev(AuxDato, "$")
 
                 DatosIn = Mid(DatosIn, FindTerminator + 1)
-                ' A CR-terminated segment without "$" is consumed and yields "", which also ends
-                ' the caller's frame loop for this read.
+                ' A CR-terminated segment without "$" is consumed, and the search goes on in the
+                ' rest, so a frame behind it still ends up in the caller's frame loop.
                 If (j > 0) Then
                     Return (Mid(AuxDato, j))
                 Else
-                    Return ("")
+                    Return (DeterminarTrama(DatosIn))
                 End If
 
             End If
