@@ -717,7 +717,7 @@ Module ModComun
             Next
             br.Close()
             filestrean.Close()
-            MsgBox("Fichero almacenado correctamente", 64)
+            MsgBox("Fichero almacenado correctamente", vbInformation)
         Catch ex As Exception
 
             ' Any conversion failure above lands here before the file is opened.

@@ -68,11 +68,11 @@ Module Mod_Funciones
                 Return True
             Else
                 Logear("Error de Checksum en '" & trama & "' " & cs_real & " <> " & cs_in)
-                Return 0
+                Return False
             End If
         Catch ex As Exception
             ' Frames shorter than three characters make Mid throw and end here as False.
-            Return 0
+            Return False
         End Try
     End Function
 

@@ -28,7 +28,6 @@ Module Mod_MMB02_EscribirParametros
     ''' <remarks></remarks>
     Sub MMB02_EscribirMemoriaTransceiver()
         Try
-            Const funcion As String = "03"
             Dim TramasTX(1) As String
             Dim Password_Pas As String = ""
             Dim Password_Act As String = ""
@@ -144,7 +143,7 @@ Module Mod_MMB02_EscribirParametros
 
                 ' This is reached only after every field has converted, so a failure above means
                 ' nothing is sent.
-                MMB02_Enviar_VectorTramasYProcesarRespuesta(TramasTX, funcion)
+                MMB02_Enviar_VectorTramasYProcesarRespuesta(TramasTX, MMB02_ESCRIBIR_PARAMETROS)
             End With
 
 

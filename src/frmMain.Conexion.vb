@@ -81,14 +81,14 @@ Partial Public Class frmMain
                 Trama += CheckSum(Trama)
                 'Puerto serie
 
-                If Tipo_Conexion = 0 Then
+                If Tipo_Conexion = PUERTO_COM Then
                     ComActivo.Write(Trama)
                     ComActivo.Write(vbCr)
                     ComActivo.Write(vbLf)
                 End If
 
                 'Puertos TCP
-                If Tipo_Conexion = 1 Then
+                If Tipo_Conexion = PUERTO_TCPIP Then
                     EnviarDatosTcp(Trama)
                 End If
 
@@ -118,10 +118,10 @@ Partial Public Class frmMain
 
             If btnConectar.Text = "Conectar" Then
 
-                ' Forced to 0, so the serial branch below always runs when connecting.
-                Tipo_Conexion = 0
+                ' Forced to PUERTO_COM, so the serial branch below always runs when connecting.
+                Tipo_Conexion = PUERTO_COM
 
-                If Tipo_Conexion = 0 Then
+                If Tipo_Conexion = PUERTO_COM Then
                     If Len(JCBoxComs.SelectedItem) = 0 Then
                         MsgBox("Debe seleccionar un puerto serie válido", vbInformation, Nothing)
                         Exit Sub
@@ -146,7 +146,7 @@ Partial Public Class frmMain
                 ' The UI is reset before Close, so it shows disconnected even if Close throws.
                 btnConectar.Text = "Conectar"
                 JCBoxComs.Enabled = True
-                If Tipo_Conexion = 0 Then
+                If Tipo_Conexion = PUERTO_COM Then
                     ComActivo.Close()
                     Logear(" \r\n Conexión cerrada en puerto COM")
                 End If
