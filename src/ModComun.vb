@@ -129,10 +129,10 @@ Module ModComun
                             cadena = cadena & "#" & Ctl2.checked.ToString & vbCrLf
                         End If
                         If TypeOf Ctl2 Is TextBox AndAlso Ctl2.name <> "txtLog" Then
-                            cadena = cadena & "#" & Ctl2.Text.ToString & vbCrLf
+                            cadena = cadena & "#" & Ctl2.Text & vbCrLf
                         End If
                         If TypeOf Ctl2 Is MaskedTextBox Then
-                            cadena = cadena & "#" & Ctl2.text.ToString & vbCrLf
+                            cadena = cadena & "#" & Ctl2.text & vbCrLf
                         End If
                         If TypeOf Ctl2 Is ComboBox Then
                             ' A combo box with no selection writes an empty value, which keeps the
@@ -143,7 +143,7 @@ Module ModComun
                             cadena = cadena & "#" & Ctl2.checked.ToString & vbCrLf
                         End If
                         If TypeOf Ctl2 Is NumericUpDown Then
-                            cadena = cadena & "#" & Ctl2.text.ToString & vbCrLf
+                            cadena = cadena & "#" & Ctl2.text & vbCrLf
                         End If
                         If TypeOf Ctl2 Is TabControl Then
                             For Each Ctl3 In Ctl2.controls
@@ -152,13 +152,13 @@ Module ModComun
                                         cadena = cadena & "#" & Ctl4.checked.ToString & vbCrLf
                                     End If
                                     If TypeOf Ctl4 Is NumericUpDown Then
-                                        cadena = cadena & "#" & Ctl4.text.ToString & vbCrLf
+                                        cadena = cadena & "#" & Ctl4.text & vbCrLf
                                     End If
                                     If TypeOf Ctl4 Is TextBox Then
-                                        cadena = cadena & "#" & Ctl4.text.ToString & vbCrLf
+                                        cadena = cadena & "#" & Ctl4.text & vbCrLf
                                     End If
                                     If TypeOf Ctl4 Is MaskedTextBox Then
-                                        cadena = cadena & "#" & Ctl4.text.ToString & vbCrLf
+                                        cadena = cadena & "#" & Ctl4.text & vbCrLf
                                     End If
                                     If TypeOf Ctl4 Is ComboBox Then
                                         cadena = cadena & "#" & Ctl4.selecteditem & vbCrLf
@@ -169,16 +169,16 @@ Module ModComun
                                                 cadena = cadena & "#" & Ctl5.checked.ToString & vbCrLf
                                             End If
                                             If TypeOf Ctl5 Is TextBox Then
-                                                cadena = cadena & "#" & Ctl5.text.ToString & vbCrLf
+                                                cadena = cadena & "#" & Ctl5.text & vbCrLf
                                             End If
                                             If TypeOf Ctl5 Is MaskedTextBox Then
-                                                cadena = cadena & "#" & Ctl5.text.ToString & vbCrLf
+                                                cadena = cadena & "#" & Ctl5.text & vbCrLf
                                             End If
                                             If TypeOf Ctl5 Is ComboBox Then
                                                 cadena = cadena & "#" & Ctl5.selecteditem & vbCrLf
                                             End If
                                             If TypeOf Ctl5 Is NumericUpDown Then
-                                                cadena = cadena & "#" & Ctl5.text.ToString & vbCrLf
+                                                cadena = cadena & "#" & Ctl5.text & vbCrLf
                                             End If
                                         Next
                                     End If
@@ -191,15 +191,15 @@ Module ModComun
                     If TypeOf Ctl Is CheckBox Then
                         cadena = cadena & "#" & Ctl.checked.ToString & vbCrLf
                     ElseIf TypeOf Ctl Is TextBox Then
-                        cadena = cadena & "#" & Ctl.Text.ToString & vbCrLf
+                        cadena = cadena & "#" & Ctl.Text & vbCrLf
                     ElseIf TypeOf Ctl Is MaskedTextBox Then
-                        cadena = cadena & "#" & Ctl.text.ToString & vbCrLf
+                        cadena = cadena & "#" & Ctl.text & vbCrLf
                     ElseIf TypeOf Ctl Is ComboBox Then
                         cadena = cadena & "#" & Ctl.selecteditem & vbCrLf
                     ElseIf TypeOf Ctl Is RadioButton Then
                         cadena = cadena & "#" & Ctl.checked.ToString & vbCrLf
                     ElseIf TypeOf Ctl Is NumericUpDown Then
-                        cadena = cadena & "#" & Ctl.text.ToString & vbCrLf
+                        cadena = cadena & "#" & Ctl.text & vbCrLf
                     End If
                 End If
             Next

@@ -113,8 +113,7 @@ Module Mod_Funciones
             Loop Until n = 0
 
 
-            Dim numbytes As Decimal = Nothing
-            numbytes = CDec(Len(strBinario) / 8)
+            Dim numbytes As Decimal = CDec(Len(strBinario) / 8)
             ' Rounded up to whole bytes. 300 is 9 bits, "100101100", and is padded to 16 as
             ' "0000000100101100".
             numbytes = Math.Ceiling(numbytes)
@@ -136,7 +135,6 @@ Module Mod_Funciones
     ''' <remarks></remarks>
     Public Function BinaryStringToInteger(ByVal strBinario As String) As Integer
         Try
-            Dim bine As Integer
             Dim i As Integer
             Dim dec As Integer
 
@@ -146,8 +144,7 @@ Module Mod_Funciones
                 dec = dec + Val(Mid(strBinario, Len(strBinario) - i + 1, 1)) * (2 ^ (i - 1))
             Next i
 
-            bine = dec
-            Return bine
+            Return dec
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error en BinaryStringToInteger")
             Return -1

@@ -104,7 +104,7 @@ Module Mod_MMB02_EscribirParametros
                 ' Text is checked rather than Value, because Value is never empty. A cleared field
                 ' sends 91, which is outside the ±90 latitude range.
                 If frmMain.nudGradosLatitudOrigen.Text.Length = 0 Then
-                    myfloat = CDec(91)
+                    myfloat = 91
                 Else
                     myfloat = frmMain.nudGradosLatitudOrigen.Value
                 End If
@@ -116,7 +116,7 @@ Module Mod_MMB02_EscribirParametros
 
                 If frmMain.nudGradosLongitudOrigen.Text.Length = 0 Then
                     ' A cleared longitude field sends 181, which is outside the ±180 range.
-                    myfloat = CDec(181)
+                    myfloat = 181
                 Else
                     myfloat = frmMain.nudGradosLongitudOrigen.Value
                 End If

@@ -49,7 +49,6 @@ Module Mod_MMB02_LeerParametros
             Dim NumTramaActual As Integer = 0
             Dim Split() As String
 
-            Split = Nothing
             Split = tramaIn.Split(",")
             NumTramaActual = Split(4)
 
