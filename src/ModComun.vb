@@ -217,20 +217,20 @@ Module ModComun
     ''' layout.
     ''' </summary>
     Function LeerParametrosDeArchivo(Optional ByVal LlamadaMenu As Boolean = False) As Boolean
-        Dim cadena As String
+        Dim Ruta As String
         Try
-            cadena = ""
+            Ruta = ""
             frmMain.OpenFileDialog1.Filter = "Leer (*.mmbtsk)|*.mmbtsk|All files (*.*)|*.*"
             frmMain.OpenFileDialog1.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
             frmMain.OpenFileDialog1.FileName = ""
             If frmMain.OpenFileDialog1.ShowDialog = DialogResult.OK Then
-                cadena = frmMain.OpenFileDialog1.FileName
+                Ruta = frmMain.OpenFileDialog1.FileName
             Else
                 Return False
             End If
 
-            If VersionValidaDeFichero(cadena) Then
-                Dim sr As New IO.StreamReader(cadena)
+            If VersionValidaDeFichero(Ruta) Then
+                Dim sr As New IO.StreamReader(Ruta)
                 ' Every # is removed, including any typed inside a value. Lines are then matched
                 ' to controls purely by position.
                 Dim aux() As String = Split(sr.ReadToEnd.Replace("#", ""), vbCrLf)
@@ -390,49 +390,49 @@ Module ModComun
     ''' </summary>
     Public Sub LeerFicheroIridium()
         Try
-            Dim cadena As String = ""
+            Dim Ruta As String = ""
             Dim val As Integer
-            Dim numDefault As Integer
+            Dim checksumCalculado As Integer
             Dim checksum As Integer
             Dim MiFloat As Single
             frmMain.OpenFileDialog1.Filter = "Files (*.sbd)|*.sbd|All files (*.*)|*.*"
             frmMain.OpenFileDialog1.FileName = ""
             If frmMain.OpenFileDialog1.ShowDialog = DialogResult.OK Then
-                cadena = frmMain.OpenFileDialog1.FileName
+                Ruta = frmMain.OpenFileDialog1.FileName
             Else
                 MsgBox("Seleccione un fichero correcto .sbd", vbInformation)
                 Exit Sub
             End If
             'Copio el fichero sobre un vector
-            Dim openStream As IO.Stream = IO.File.OpenRead(cadena)
+            Dim openStream As IO.Stream = IO.File.OpenRead(Ruta)
             ' The buffer is sized to the exact file length, so the last byte is always the
             ' checksum.
-            Dim FileLength As Long = FileLen(cadena)
-            Dim streamReader As New IO.BufferedStream(openStream)
-            Dim FileStream(FileLength - 1) As Byte
-            streamReader.Read(FileStream, 0, FileLength)
-            streamReader.Close()
+            Dim FileLength As Long = FileLen(Ruta)
+            Dim lector As New IO.BufferedStream(openStream)
+            Dim BytesFichero(FileLength - 1) As Byte
+            lector.Read(BytesFichero, 0, FileLength)
+            lector.Close()
 
             ' ParametersVector drops the three header bytes and the final checksum byte, so
             ' ParametersVector(n) is file byte n + 3. For a 133-byte file it holds 129 bytes, and
             ' ParametersVector(122) is file byte 125.
-            Dim ParametersVector() As Byte = ExtraerSubVector(FileStream, 3, (FileLength - 3 - 1))
+            Dim ParametersVector() As Byte = ExtraerSubVector(BytesFichero, 3, (FileLength - 3 - 1))
 
             ' A file too short for the header makes ExtraerSubVector return Nothing. GetString
             ' then throws into the Catch below.
-            If System.Text.Encoding.ASCII.GetString(ExtraerSubVector(FileStream, 0, 3)) <> "PMT" Then
+            If System.Text.Encoding.ASCII.GetString(ExtraerSubVector(BytesFichero, 0, 3)) <> "PMT" Then
                 MsgBox("El fichero no es compatible o no lleva la cabecera esperada", vbInformation)
                 Exit Sub
             End If
             'Compruebo el checksum del fichero
-            checksum = FileStream(FileLength - 1)
-            numDefault = 255 'valor inicial que luego se va haceindo XOR
+            checksum = BytesFichero(FileLength - 1)
+            checksumCalculado = 255 'valor inicial que luego se va haceindo XOR
             ' This folds every byte except the last, header included. It matches the loop in
             ' EscribirFicheroIridium, which starts from the same seed of 255.
             For val = 0 To FileLength - 2
-                numDefault = numDefault Xor FileStream(val)
+                checksumCalculado = checksumCalculado Xor BytesFichero(val)
             Next
-            If numDefault <> checksum Then
+            If checksumCalculado <> checksum Then
                 MsgBox("Error de checksum", vbInformation)
                 Exit Sub
             End If
@@ -557,12 +557,12 @@ Module ModComun
     ''' </summary>
     Public Sub EscribirFicheroIridium()
         Try
-            Dim cadena As String = ""
+            Dim Ruta As String = ""
             Dim val As Integer
             frmMain.SaveFileDialog1.FileName = ""
             frmMain.SaveFileDialog1.Filter = "txt files (*.sbd)|*.sbd|All files (*.*)|*.*"
             If frmMain.SaveFileDialog1.ShowDialog = DialogResult.OK Then
-                cadena = frmMain.SaveFileDialog1.FileName
+                Ruta = frmMain.SaveFileDialog1.FileName
             Else
                 Exit Sub
             End If
@@ -710,13 +710,13 @@ Module ModComun
             ComandoConCabecera(ComandoConCabecera.Length - 1) = XORr 'Asignamos el Checksum al ultimo byte del comando
 
             'Primero escribimos el fichero en el disco duro
-            Dim filestrean As New IO.FileStream(cadena, IO.FileMode.Create, IO.FileAccess.Write)
-            Dim br As New IO.BinaryWriter(filestrean)
+            Dim flujo As New IO.FileStream(Ruta, IO.FileMode.Create, IO.FileAccess.Write)
+            Dim br As New IO.BinaryWriter(flujo)
             For index As Integer = 0 To ComandoConCabecera.Length - 1
                 br.Write(ComandoConCabecera(index))
             Next
             br.Close()
-            filestrean.Close()
+            flujo.Close()
             MsgBox("Fichero almacenado correctamente", vbInformation)
         Catch ex As Exception
 

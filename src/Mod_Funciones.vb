@@ -279,8 +279,8 @@ Module Mod_Funciones
                 If Not RutaFicheroLog Is Nothing Then
                     ' The file is opened in append mode and closed on every call, so each line is
                     ' on disk before the next one is written.
-                    Using sr As New StreamWriter(RutaFicheroLog, True)
-                        sr.WriteLine(Now & " " & DatosIn)
+                    Using sw As New StreamWriter(RutaFicheroLog, True)
+                        sw.WriteLine(Now & " " & DatosIn)
                     End Using
                 End If
             End If

@@ -31,8 +31,8 @@ Module Mod_MMB02_EscribirParametros
             Dim TramasTX(1) As String
             Dim Password_Pas As String = ""
             Dim Password_Act As String = ""
-            Dim A As String = ""
-            Dim B As String = ""
+            Dim ParteAlta As String = ""
+            Dim ParteBaja As String = ""
 
             'A la hora de editar, tenemos que tener en cuenta el tema de las palabras de 2 bytes (necesitan 2 enteros).
 
@@ -47,40 +47,40 @@ Module Mod_MMB02_EscribirParametros
                 ' Two-byte values are sent high byte first: "12.5" becomes 1250, sent as 4,226
                 ' (4*256+226). Non-numeric text makes CInt throw, and the catch below reports it.
                 Dim l_AlarmaBateriaBaja As Integer = CInt(ConvertirDecimalEntero(.txtAlarmaBateriaBaja.Text, 2, 2))
-                A = l_AlarmaBateriaBaja \ 256 'Parte Alta
-                B = l_AlarmaBateriaBaja Mod 256 'Parte baja
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_AlarmaBateriaBaja \ 256 'Parte Alta
+                ParteBaja = l_AlarmaBateriaBaja Mod 256 'Parte baja
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 Dim l_AlarmaSobrecorriente = CInt(ConvertirDecimalEntero(.txtAlarmaSobrecorriente.Text, 2, 2))
-                A = l_AlarmaSobrecorriente \ 256
-                B = l_AlarmaSobrecorriente Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_AlarmaSobrecorriente \ 256
+                ParteBaja = l_AlarmaSobrecorriente Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 ' With one decimal digit, "12.5" becomes 125, sent as 0,125.
                 Dim l_ResetIridium1 = CInt(ConvertirDecimalEntero(.txtResetIridium1.Text, 2, 1))
-                A = l_ResetIridium1 \ 256
-                B = l_ResetIridium1 Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_ResetIridium1 \ 256
+                ParteBaja = l_ResetIridium1 Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 Dim l_ResetIridium2 = CInt(ConvertirDecimalEntero(.txtResetIridium2.Text, 2, 1))
-                A = l_ResetIridium2 \ 256
-                B = l_ResetIridium2 Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_ResetIridium2 \ 256
+                ParteBaja = l_ResetIridium2 Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 Dim l_ResetMF12 = CInt(ConvertirDecimalEntero(.txtResetMF12.Text, 2, 1))
-                A = l_ResetMF12 \ 256
-                B = l_ResetMF12 Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_ResetMF12 \ 256
+                ParteBaja = l_ResetMF12 Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 Dim l_ResetAIS = CInt(ConvertirDecimalEntero(.txtResetAIS.Text, 2, 1))
-                A = l_ResetAIS \ 256
-                B = l_ResetAIS Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_ResetAIS \ 256
+                ParteBaja = l_ResetAIS Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 Dim l_ResetHIPAP = CInt(ConvertirDecimalEntero(.txtResetHIPAP.Text, 2, 1))
-                A = l_ResetHIPAP \ 256
-                B = l_ResetHIPAP Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_ResetHIPAP \ 256
+                ParteBaja = l_ResetHIPAP Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 TramasTX(0) += CStr(.nudResetModulosIridium.Value) & ","
                 TramasTX(0) += CStr(.nudTimeoutIridium.Value) & ","
@@ -90,9 +90,9 @@ Module Mod_MMB02_EscribirParametros
                 TramasTX(0) += CStr(.nudFiltroDeteccionDia.Value) & ","
 
                 Dim l_DireccionCnode = Convert.ToInt32(.nudDireccionCnode.Value)
-                A = l_DireccionCnode \ 256
-                B = l_DireccionCnode Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_DireccionCnode \ 256
+                ParteBaja = l_DireccionCnode Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
                 TramasTX(0) += CStr(.nudTMaxSinrecibirCnode.Value) & ","
                 TramasTX(0) += CStr(.nudHoraEnvioD0.Value) & ","
                 TramasTX(0) += CStr(.nudMinutoEnvioD0.Value) & ","
@@ -124,22 +124,22 @@ Module Mod_MMB02_EscribirParametros
                 myBytes = BitConverter.GetBytes(CSng(myfloat))
                 TramasTX(0) += CStr(myBytes(0)) & "," & CStr(myBytes(1)) & "," & CStr(myBytes(2)) & "," & CStr(myBytes(3)) & ","
                 Dim l_Borneo = Convert.ToInt32(frmMain.nudMetrosBorneo.Value)
-                A = l_Borneo \ 256
-                B = l_Borneo Mod 256
+                ParteAlta = l_Borneo \ 256
+                ParteBaja = l_Borneo Mod 256
 
-                TramasTX(0) += A & "," & B & ","
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
                 TramasTX(0) += CStr(frmMain.nudFrecPrimeraHoraAlarma.Value) & ","
 
                 Dim l_Frec_Envio_Alarma = Convert.ToInt32(frmMain.nudFrecEnvioAlarma.Value)
-                A = l_Frec_Envio_Alarma \ 256
-                B = l_Frec_Envio_Alarma Mod 256
-                TramasTX(0) += A & "," & B & ","
+                ParteAlta = l_Frec_Envio_Alarma \ 256
+                ParteBaja = l_Frec_Envio_Alarma Mod 256
+                TramasTX(0) += ParteAlta & "," & ParteBaja & ","
 
                 Dim l_Radio_Borneo_Maximo = Convert.ToInt32(frmMain.nudRadioBorneoMaximo.Value)
-                A = l_Radio_Borneo_Maximo \ 256
-                B = l_Radio_Borneo_Maximo Mod 256
+                ParteAlta = l_Radio_Borneo_Maximo \ 256
+                ParteBaja = l_Radio_Borneo_Maximo Mod 256
                 ' The last field has no trailing comma.
-                TramasTX(0) += A & "," & B
+                TramasTX(0) += ParteAlta & "," & ParteBaja
 
                 ' This is reached only after every field has converted, so a failure above means
                 ' nothing is sent.
