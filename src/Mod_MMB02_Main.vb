@@ -48,7 +48,6 @@ Module Mod_MMB02_Main
             MaxReintentos = CInt(frmMain.nudMaxReintentos.Value)
             MostrarBarraProgreso(True)
             For i = 0 To VectorTramasMMB02.Length - 1
-                NumReintento = 0
                 For NumReintento = 0 To (MaxReintentos - 1)
                     ' An empty or missing frame is skipped without being sent.
                     If (VectorTramasMMB02(i) Is Nothing) OrElse (VectorTramasMMB02(i).Length = 0) Then Exit For

@@ -115,7 +115,7 @@ Partial Public Class frmMain
 
     End Sub
     '********************************************************************************************************
-    Private Sub WinSockCliente_DatosRecibidos(ByVal datos As String) Handles Me.DatosRecibidos
+    Private Sub frmMain_DatosRecibidos(ByVal datos As String) Handles Me.DatosRecibidos
         ' Frames arrive on the socket thread, so processing is marshalled to the form's thread
         ' before it touches controls.
         If Me.InvokeRequired Then
